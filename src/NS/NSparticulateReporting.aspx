@@ -1,6 +1,5 @@
-<%@ Page Language="VB" AutoEventWireup="false" CodeFile="NSparticulateReporting.aspx.vb" Inherits="NS_NSparticulateReporting" %>
+<%@ Page Language="VB" AutoEventWireup="false" CodeBehind="NSparticulateReporting.aspx.vb" Inherits="NS_NSparticulateReporting" %>
 
-<%@ Register Assembly="CylazaFx40.Sysatro.CAS.Core" Namespace="CylazaFx40.Sysatro.CAS.Core" TagPrefix="cc1" %>
 <!DOCTYPE html>
 
 <html xmlns="http://www.w3.org/1999/xhtml">
@@ -30,6 +29,7 @@
         try {
 
             var mybasePath = top.basepath
+            var gJsVerion = top.gJsVerion;
             document.write("<scr" + "ipt type='text/javascript' src='" + mybasePath + "/Script/common.js?ver=" + gJsVerion + "'></scr" + "ipt>");
         }
         catch (e) {
@@ -62,6 +62,63 @@
         catch (e) {
             alert(e.message);
         }
+    </script>
+
+    <script language="javascript" type="text/javascript">
+        function pageLoad() {
+            $('#txttimestarted:enabled').val(function (i, v) { return v || DefaultTimeStarted; });
+            $('#txttimenoticed:enabled').val(function (i, v) { return v || DefaultTimeNoticed; });
+            $('#txtreceiptdate:enabled').val(function (i, v) { return v || DefaultReceiptDate; });
+            if ($('#chkmedaddedYes').is(':checked:enabled')) {
+                $('#txtmedicinename').prop('disabled', false);
+            }
+            $('#hdnitcode').val($('#txtmedicinename').val());
+            DrawDatetimePicker();
+        }
+
+        function callPageMethod(name, paramData, done) {
+            $.ajax({ type: 'POST', url: modulename + '/' + name, contentType: 'application/json; charset=utf-8', dataType: 'json',
+                data: JSON.stringify({ paramData: paramData }) }).done(function (r) { done(r.d); });
+        }
+
+        var rowBeforeList;
+        $(document).on('change', '#txttimestarted, #txttimenoticed', function () {
+            callPageMethod('checkdate', { start: $('#txttimestarted').val(), end: $('#txttimenoticed').val() }, function (d) {
+                if (d == 'False') {
+                    ShowError('Warning', 'Time particles noticed is before the time infusion started');
+                    $('#txttimenoticed').val('');
+                }
+            });
+        }).on('change', '#chkmedaddedYes, #chkmedaddesNo', function () {
+            var yes = $('#chkmedaddedYes').is(':checked');
+            $('#txtmedicinename').prop('disabled', !yes);
+            if (!yes) {
+                $('#txtmedicinename, #hdnitcode').val('');
+            }
+        }).on('input', '#txtmedicinename', function () {
+            $('#hdnitcode').val($(this).val());
+        }).on('click', '#ViewButton', function () {
+            callPageMethod('loadprevious', { ptno: $('#hdnptno').val(), ipno: $('#hdnipno').val() }, function (d) {
+                rowBeforeList = $('#hdnselectedrow').val();
+                $('#Tab td:first').html(d);
+                $('#divprev').show();
+            });
+        }).on('click', '#tblprevious tbody tr', function () {
+            $(this).addClass('selected').siblings().removeClass('selected');
+            $('#hdnselectedrow').val($(this).find('input[id=hidipnslno]').val());
+        }).on('click', '#btnSOk', function () {
+            if ($('#tblprevious tr.selected').length == 0) {
+                ShowError('Warning', 'Select a report');
+                return;
+            }
+            $('#divprev').hide();
+            $('#btnload').click();
+        }).on('click', '#btnSclose', function () {
+            $('#hdnselectedrow').val(rowBeforeList);
+            $('#divprev').hide();
+        }).on('click', '#btnprint', function () {
+            window.print();
+        });
     </script>
    
 </head>
@@ -154,7 +211,7 @@
                         <input type="hidden" id="hdnstatus" runat="server"/>
                         <input type="hidden" id="hdnnsuscode" runat="server" />
                         <table align="center" width="98%" style="text-align: left;" class="fixed_header">
-                            <tr>
+                            <tr class="nssection">
                                
                                 <td style="width: 18%">Solution Name</td>
                                 <td style="width: 20%">
@@ -168,7 +225,7 @@
                             </tr>
                            
 
-                              <tr>
+                              <tr class="nssection">
                                 <td >Medicine Added</td>
                                 <td >
                                    <input type = "radio" name = "med" id="chkmedaddedYes" runat="server"/><label id="lblchkyes" runat="server">&nbsp;&nbsp; Yes&nbsp;&nbsp; </label>
@@ -181,8 +238,8 @@
                             </tr>
 
 
-                             <tr>
-                                <td >Time particles noticed</td>
+                             <tr class="nssection">
+                                <td >Time infusion started</td>
                                 <td >
                                     <input type="text" id="txttimestarted" runat="server" class="Mandatory" onclick="DrawDatetimePicker();" readonly="readonly"/></td>
                                 <td>Time particles noticed</td>
@@ -190,7 +247,7 @@
                                     <input type="text"  id="txttimenoticed" runat="server" class="Mandatory" readonly="readonly"/></td>
                              </tr>
                              
-                            <tr>
+                            <tr class="nssection">
                                 <td >Name of the person who started infusion</td>
                                 <td >
                                     <input type="text" id="txtstartedperson" runat="server" maxlength="40"/></td>
@@ -199,7 +256,7 @@
                                     <input type="text" id="txtnoticedperson" runat="server" maxlength="40"/></td>
 
                             </tr>
-                             <tr>
+                             <tr class="nssection">
                                 <td colspan="2">
                                     <input type = "checkbox" id="chkdiscontinue" runat="server" name="actiontaken"  value = "1" /><label id="lbldiscontinue">&nbsp; Discontinue I/v solution</label>
                                 </td>
@@ -214,7 +271,7 @@
                                     <input id="chkinform" runat="server" style="" name="actiontaken2" type = "checkbox" value = "1" /><label id="lblinform">&nbsp; Inform the supervisor(If condition is very severe)</label>
                                 </td>
                             </tr>
-                            <tr>
+                            <tr class="pharmacy">
                                 <td style="width: 18%">Physician / Nurse received person</td>
                                 <td style="width: 20%">
                                     <input type="text" id="txtphyrecvperson" runat="server" class="Mandatory" maxlength="40"/></td>
@@ -227,7 +284,7 @@
 
                                     <input type="checkbox" id="chksupervisorinformno" runat="server" checked="true"/><label id="lblsupervisorno" runat="server">&nbsp; No</label></td>
                             </tr>
-                            <tr>
+                            <tr class="pharmacy">
                                 <td style="width: 18%">Action taken</td>
                                 <td style="width: 20%">
                                     <textarea id="txtactiontaken" runat="server" cols="5" maxlength="500" name="txtrefremark" rows="5" style="width: 80%; max-width: 100%; resize: none; max-height: 150px; margin-right: 2%;"></textarea></td>
