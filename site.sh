@@ -4,8 +4,9 @@ set -e
 cd "$(dirname "$0")"
 ROOT=$PWD
 PORT=${PORT:-8080}
-FCGI_PORT=${FCGI_PORT:-9000}
-RUN=${RUN:-/tmp/ivparticulate-$PORT}
+[ "$1" = test ] && PORT=${TEST_PORT:-8081}
+FCGI_PORT=$((PORT + 1000))
+RUN=/tmp/ivparticulate-$PORT
 
 install() {
     apt-get update
