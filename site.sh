@@ -36,7 +36,7 @@ database() {
 }
 
 sql() {
-    PGPASSWORD=ivparticulate psql -h 127.0.0.1 -U ivparticulate -d ivparticulate -q -v ON_ERROR_STOP=1 "$@"
+    PGOPTIONS="-c client_min_messages=warning" PGPASSWORD=ivparticulate psql -h 127.0.0.1 -U ivparticulate -d ivparticulate -q -v ON_ERROR_STOP=1 "$@"
 }
 
 serve() {
