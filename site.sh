@@ -26,7 +26,7 @@ build() {
 }
 
 database() {
-    pg_ctlcluster 15 main status >/dev/null || pg_ctlcluster 15 main start
+    pg_ctlcluster 15 main status >/dev/null || { pg_ctlcluster 15 main start; PG_STARTED=1; }
     local q="psql -v ON_ERROR_STOP=1 -tAc"
     su postgres -c "$q \"SELECT 1 FROM pg_roles WHERE rolname = 'ivparticulate'\"" | grep -q 1 ||
         su postgres -c "$q \"CREATE USER ivparticulate PASSWORD 'ivparticulate'\""
@@ -59,7 +59,7 @@ case "$1" in
         build
         database
         sql -f tests/data.sql
-        trap 'kill $(jobs -p) 2>/dev/null' EXIT
+        trap 'kill $(jobs -p) 2>/dev/null; [ -z "$PG_STARTED" ] || pg_ctlcluster 15 main stop' EXIT
         serve
         SITE_URL="http://127.0.0.1:$PORT" SITE_DIR="$ROOT/src" dotnet test tests/Site.Tests.vbproj -nologo
         ;;
