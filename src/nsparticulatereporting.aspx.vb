@@ -350,9 +350,9 @@ Public Class NS_NSparticulateReporting
                     objGen.RunScript(Me, "$('#btncancel').hide();$('#btnnew').hide();$('#txttimenoticed').focus();", True)
                     Return False
                 End If
-                objDto.IPC_SOLUTION = Replace(Trim(txtsolutionname.Value), "'", "''")
-                objDto.IPC_BATCHNO = Replace(Trim(txtbatchno.Value), "'", "''")
-                objDto.IPC_COMPANY = Replace(Trim(txtcompany.Value), "'", "''")
+                objDto.IPC_SOLUTION = Trim(txtsolutionname.Value)
+                objDto.IPC_BATCHNO = Trim(txtbatchno.Value)
+                objDto.IPC_COMPANY = Trim(txtcompany.Value)
 
                 If chkmedaddedYes.Checked = True Then
                     objDto.IPC_MEDICINEADDED = "Y"
@@ -368,8 +368,8 @@ Public Class NS_NSparticulateReporting
                     objDto.IPC_MEDICINEADDED = "N"
                 End If
 
-                objDto.IPC_STARTEDPERSON = Replace(Trim(txtstartedperson.Value), "'", "''")
-                objDto.IPC_NOTICEDPERSON = Replace(Trim(txtnoticedperson.Value), "'", "''")
+                objDto.IPC_STARTEDPERSON = Trim(txtstartedperson.Value)
+                objDto.IPC_NOTICEDPERSON = Trim(txtnoticedperson.Value)
 
                 If chkdiscontinue.Checked = True Then
                     objDto.IPC_ACTIONDISCONTINUE = "Y"
@@ -394,7 +394,7 @@ Public Class NS_NSparticulateReporting
                     objGen.RunScript(Me, "$('#btncancel').hide();$('#btnnew').hide();", True)
                     Return False
                 End If
-                objDto.IPC_RECEIVEPERSON = Replace(Trim(txtphyrecvperson.Value), "'", "''")
+                objDto.IPC_RECEIVEPERSON = Trim(txtphyrecvperson.Value)
                 If Not hdnselectedrow.Value = "" Then
                     If Not txtreceiptdate.Value = "" Then
                         If Not objGen.ConvertToDate(txtreceiptdate.Value.Trim, objDto.IPD_RECEIPTDATE, "dd/MM/yyyy hh:mm tt") Then
@@ -409,9 +409,9 @@ Public Class NS_NSparticulateReporting
                     End If
                 End If
 
-                objDto.IPC_PHARMACYACTION = Replace(Trim(txtactiontaken.Value), "'", "''")
-                objDto.IPC_FINALREPORT = Replace(Trim(txtfinalreport.Value), "'", "''")
-                objDto.IPC_NSINFORM = Replace(Trim(txtinofrmns.Value), "'", "''")
+                objDto.IPC_PHARMACYACTION = Trim(txtactiontaken.Value)
+                objDto.IPC_FINALREPORT = Trim(txtfinalreport.Value)
+                objDto.IPC_NSINFORM = Trim(txtinofrmns.Value)
 
                 If chksupervisorinformyes.Checked = True Then
                     objDto.IPC_SUPERVISORINFORM = "Y"

@@ -11,7 +11,7 @@ Public Class PageTests
             {"txtsolutionname", solution}, {"txtbatchno", "B-17"}, {"txtcompany", "Acme Fluids"},
             {"med", "chkmedaddedYes"}, {"txtmedicinename", "Potassium chloride"}, {"hdnitcode", "Potassium chloride"},
             {"txttimestarted", "15/12/2026 10:00 AM"}, {"txttimenoticed", "15/12/2026 11:30 AM"},
-            {"txtstartedperson", "Nurse A"}, {"txtnoticedperson", "Nurse B"}, {"chkdiscontinue", "on"}, {"chksendbottle", "on"}}
+            {"txtstartedperson", "Nurse A"}, {"txtnoticedperson", "Sr. D'Souza"}, {"chkdiscontinue", "on"}, {"chksendbottle", "on"}}
     End Function
 
     Private Shared Function Nurse(ipno As String) As PageClient
@@ -63,7 +63,7 @@ Public Class PageTests
         Assert.Contains(Saved, page.Save(Report("Saline 0.9%")))
         Assert.Equal("", page.Value("txtsolutionname"))
         Dim list As String = Previous(page)
-        Assert.Contains("<td>Saline 0.9%</td><td>15/12/2026 10:00 AM</td><td>15/12/2026 11:30 AM</td><td>Nurse B</td>", list)
+        Assert.Contains("<td>Saline 0.9%</td><td>15/12/2026 10:00 AM</td><td>15/12/2026 11:30 AM</td><td>Sr. D&#39;Souza</td>", list)
     End Sub
 
     <Theory>
@@ -109,7 +109,7 @@ Public Class PageTests
         Assert.Equal("15/12/2026 10:00 AM", page.Value("txttimestarted"))
         Assert.Equal("15/12/2026 11:30 AM", page.Value("txttimenoticed"))
         Assert.Equal("Nurse A", page.Value("txtstartedperson"))
-        Assert.Equal("Nurse B", page.Value("txtnoticedperson"))
+        Assert.Equal("Sr. D'Souza", page.Value("txtnoticedperson"))
         Assert.True(page.Checked("chkdiscontinue"))
         Assert.False(page.Checked("chksealbottle"))
         Assert.True(page.Checked("chksendbottle"))
@@ -129,6 +129,7 @@ Public Class PageTests
         Assert.Single(serial)
         page.OpenReport(serial(0))
         Assert.Equal("B-18", page.Value("txtbatchno"))
+        Assert.Equal("Sr. D'Souza", page.Value("txtnoticedperson"))
         Assert.False(page.Checked("chkdiscontinue"))
         Assert.True(page.Checked("chksealbottle"))
         Assert.Equal("Potassium chloride", page.Value("txtmedicinename"))
@@ -170,11 +171,11 @@ Public Class PageTests
         SaveAndOpen("T10", "Heparin drip")
         Dim page As PageClient = Pharmacy("T10")
         Assert.Contains(Saved, page.Save(New Dictionary(Of String, String) From {
-            {"txtphyrecvperson", "Pharmacist P"}, {"txtreceiptdate", "15/12/2026 02:15 PM"}, {"txtactiontaken", "Batch quarantined"},
+            {"txtphyrecvperson", "Dr. O'Neil"}, {"txtreceiptdate", "15/12/2026 02:15 PM"}, {"txtactiontaken", "Batch quarantined"},
             {"txtfinalreport", "Particles confirmed"}, {"txtinofrmns", "Nursing office told"},
             {"chksupervisorinformyes", "on"}, {"chksupervisorinformno", Nothing}}))
         Dim nursing As PageClient = OpenLatest(Nurse("T10"))
-        Assert.Equal("Pharmacist P", nursing.Value("txtphyrecvperson"))
+        Assert.Equal("Dr. O'Neil", nursing.Value("txtphyrecvperson"))
         Assert.Equal("15/12/2026 02:15 PM", nursing.Value("txtreceiptdate"))
         Assert.Equal("Batch quarantined", nursing.Value("txtactiontaken"))
         Assert.Equal("Particles confirmed", nursing.Value("txtfinalreport"))
