@@ -287,6 +287,7 @@ Public Class NS_NSparticulateReporting
         chksupervisorinformyes.Checked = False
         hdnnsuscode.Value = ""
         hdnstatus.Value = ""
+        hdnselectedrow.Value = ""
         objGen.RunScript(Me, "$('#btnprint').hide();", True)
         objGen.RunScript(Me, "$('#btncancel').hide();", True)
         pagerefresh()

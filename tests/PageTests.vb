@@ -125,9 +125,10 @@ Public Class PageTests
         Dim page As PageClient = SaveAndOpen("T06", "Dextrose 5%")
         Assert.Contains(Saved, page.Save(New Dictionary(Of String, String) From {
             {"txtbatchno", "B-18"}, {"chkdiscontinue", Nothing}, {"chksealbottle", "on"}, {"hdnitcode", "Potassium chloride"}}))
+        Assert.Contains(Saved, page.Save(Report("Fresh solution")))
         Dim serial As List(Of String) = Serials(page)
-        Assert.Single(serial)
-        page.OpenReport(serial(0))
+        Assert.Equal(2, serial.Count)
+        page.OpenReport(serial(1))
         Assert.Equal("B-18", page.Value("txtbatchno"))
         Assert.Equal("Sr. D'Souza", page.Value("txtnoticedperson"))
         Assert.False(page.Checked("chkdiscontinue"))
@@ -153,6 +154,8 @@ Public Class PageTests
         Assert.Contains("ShowError('Info','Data Cancelled successfully');", page.Post(New Dictionary(Of String, String), "btncancel"))
         Assert.Empty(Serials(page))
         Assert.Equal("", Pharmacy("T08").Value("txtsolutionname"))
+        Assert.Contains(Saved, page.Save(Report("Replacement solution")))
+        Assert.Single(Serials(page))
         Assert.Contains("ShowError('Error','No Request selected');", Nurse("T08").Post(New Dictionary(Of String, String), "btncancel"))
     End Sub
 
