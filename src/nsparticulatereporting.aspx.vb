@@ -449,6 +449,7 @@ Public Class NS_NSparticulateReporting
             Return True
         Catch ex As Exception
             objGen.AddToLogFile("Method : " + System.Reflection.MethodBase.GetCurrentMethod().Name + " , Exception: " + ex.Message + " Exception Path : " + System.Web.HttpContext.Current.Request.RawUrl, ex, "", "")
+            objGen.RunScript(Me, "ShowError('Error','Failed to save');", True)
             Return False
         Finally
             objGen.RunScript(Me, "$('#btSave').removeAttr('disabled');", True)
@@ -490,6 +491,7 @@ Public Class NS_NSparticulateReporting
 
         Catch ex As Exception
             objGen.AddToLogFile("Method : " + System.Reflection.MethodBase.GetCurrentMethod().Name + " , Exception: " + ex.Message + " Exception Path : " + System.Web.HttpContext.Current.Request.RawUrl, ex, "", "")
+            objGen.RunScript(Me, "ShowError('Error','Failed to Save.');", True)
             Return False
         Finally
             objGen.RunScript(Me, "$('#btncancel').removeAttr('disabled');", True)
