@@ -48,20 +48,20 @@ Public Class NS_NSparticulateReporting
         Dim objGen As New GenFunction()
         Dim retData As String
 
-        Dim strart As DateTime = New DateTime()
+        Dim startdate As DateTime = New DateTime()
         Dim enddate As DateTime = New DateTime()
 
         Try
 
             If paramData("start") <> "" Then
-                objGen.ConvertToDate(paramData("start"), strart, "dd/MM/yyyy hh:mm tt")
+                objGen.ConvertToDate(paramData("start"), startdate, "dd/MM/yyyy hh:mm tt")
             End If
             If paramData("end") <> "" Then
                 objGen.ConvertToDate(paramData("end"), enddate, "dd/MM/yyyy hh:mm tt")
             End If
 
 
-            If strart <= enddate Then
+            If startdate <= enddate Then
                 retData = ""
             Else
                 retData = "False"
@@ -426,7 +426,7 @@ Public Class NS_NSparticulateReporting
             objDto.BD_CODE = hdnBedCode.Value
 
             If hdnselectedrow.Value <> "" Then
-                objDto.IPn_SLNO = hdnselectedrow.Value.Trim
+                objDto.IPN_SLNO = hdnselectedrow.Value.Trim
                 If objBll.UpdateIVParticulate(objDto, Request("Cmodule")) = True Then
                     objGen.RunScript(Me, "ShowError('Info','Data saved successfully');", True)
                     objGen.RunScript(Me, "$('#btncancel').hide();$('#btnnew').hide();", True)
