@@ -79,9 +79,8 @@ Public Class NS_NSparticulateReporting
         Dim objBll As New Cylaza.Mediware.CAS.Domain.IvParticulateBLL
         Dim dtprev As New DataTable
         Dim RetData As String
-        Dim ptno, ipno, sOutput As String, ipnsno As String
+        Dim ptno, ipno, sOutput As String
         ptno = ""
-        ipnsno = ""
         ipno = ""
         sOutput = ""
         Try
@@ -136,7 +135,6 @@ Public Class NS_NSparticulateReporting
             divLbl_IpNo.InnerText = Request.QueryString("IpNo").ToString
             hdnipno.Value = Request.QueryString("IpNo").ToString
             hdnptno.Value = Request.QueryString("Pt_No").ToString
-            Dim adt As Date = CDate(dt.Rows(0)("AdmitDate"))
             Dim objGen As New GenFunction
             divLbl_AdmitDate.InnerText = objGen.GetDateString(CDate(dt.Rows(0)("AdmitDate")), "dd/MM/yyyy hh:mm:ss tt")
             Dim sage, sex As String
@@ -187,7 +185,6 @@ Public Class NS_NSparticulateReporting
         End Try
     End Sub
     Private Sub LoadPreviousdetails()
-        Dim objDto As New Cylaza.Mediware.CAS.Core.IvParticulateDto
         Dim objBll As New Cylaza.Mediware.CAS.Domain.IvParticulateBLL
         Dim dt As New DataTable
         Dim objGen As New GenFunction()
@@ -456,7 +453,7 @@ Public Class NS_NSparticulateReporting
         End Try
     End Function
     Private Sub RunScript(ByVal Script As String)
-        ScriptManager.RegisterClientScriptBlock(DirectCast(Me, Page), [GetType](), DateTime.Now.ToString("yyyyMMddHHmmss") & Rnd(1500), Script, True)
+        ScriptManager.RegisterClientScriptBlock(Me, [GetType](), DateTime.Now.ToString("yyyyMMddHHmmss") & Rnd(1500), Script, True)
     End Sub
 
     Protected Sub btnnew_ServerClick(sender As Object, e As System.EventArgs) Handles btnnew.ServerClick
@@ -469,7 +466,6 @@ Public Class NS_NSparticulateReporting
     End Sub
 
     Private Function Cancel() As Boolean
-        Dim objDto As New Cylaza.Mediware.CAS.Core.IvParticulateDto
         Dim objBll As New Cylaza.Mediware.CAS.Domain.IvParticulateBLL
         Dim objGen As New GenFunction()
 
